@@ -36,7 +36,7 @@ namespace ZipCheck
  
 				case 5:
 					// Get int value of code
-					int codeLength = System.Convert.ToInt32(code);
+					System.Int32.TryParse(code, System.Globalization.NumberStyles.None, null, out int codeLength);
 					// Convert back to string
 					convertCode = codeLength.ToString();
 					// Pad with 0s on left, in string to length evaluation.
@@ -53,7 +53,7 @@ namespace ZipCheck
 					// Pull first 5 for evaluation
 					usZipStart = code.Substring(0,5);
 					// Get int value of code
-					codeLength = System.Convert.ToInt32(usZipStart);
+					System.Int32.TryParse(usZipStart, System.Globalization.NumberStyles.None, null, out codeLength);
 					// Convert back to string
 					convertCode = codeLength.ToString();
 					// Pad with 0s on left, in string to length evaluation.
@@ -65,7 +65,7 @@ namespace ZipCheck
 					// Pick up after first five and "-"
 					usZipCenter = code.Substring(6,4);
 					// Get int value of code
-					codeLength = System.Convert.ToInt32(usZipCenter);
+					System.Int32.TryParse(usZipCenter, System.Globalization.NumberStyles.None, null, out codeLength);
 					// Convert back to string
 					convertCode = codeLength.ToString();
 					// Pad with 0s on left, in string to length evaluation.

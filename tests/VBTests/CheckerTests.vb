@@ -1,7 +1,7 @@
 Public Class CheckerTests
     <Theory>
     <InlineData("CheckZip", "20500", "OK")>
-    <InlineData("CheckZip", "", "invalid length")>
+    <InlineData("CheckZip", "2050A", "Non numeric characters in 5 digit code")>
     <InlineData("CheckJapan", "100-0001", "OK")>
     Public Sub ButtonWritesCheckersMessage(ByVal button As String, ByVal input As String, ByVal expected As String)
         Using form As New VBZipTest.Form1
