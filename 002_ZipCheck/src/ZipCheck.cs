@@ -20,7 +20,7 @@ namespace ZipCheck
 			// Used to make sure the code is a number when padded left by 0
 			string convertCode = null;  
 			// Used for zip's last 4 digits
-			string usZipCenter = null;  
+			string usZipEnd = null;  
 			// Used for zip's Start Section
 			string usZipStart = null;
 			// Starts as "OK" and is overwritten by each failing check, so the last failure in
@@ -36,9 +36,9 @@ namespace ZipCheck
  
 				case 5:
 					// Get int value of code
-					System.Int32.TryParse(code, System.Globalization.NumberStyles.None, null, out int codeLength);
+					System.Int32.TryParse(code, System.Globalization.NumberStyles.None, null, out int codeValue);
 					// Convert back to string
-					convertCode = codeLength.ToString();
+					convertCode = codeValue.ToString();
 					// Pad with 0s on left, in string to length evaluation.
 					convertCode = convertCode.PadLeft(5,'0');
 					// Make sure they're the same value
@@ -53,9 +53,9 @@ namespace ZipCheck
 					// Pull first 5 for evaluation
 					usZipStart = code.Substring(0,5);
 					// Get int value of code
-					System.Int32.TryParse(usZipStart, System.Globalization.NumberStyles.None, null, out codeLength);
+					System.Int32.TryParse(usZipStart, System.Globalization.NumberStyles.None, null, out codeValue);
 					// Convert back to string
-					convertCode = codeLength.ToString();
+					convertCode = codeValue.ToString();
 					// Pad with 0s on left, in string to length evaluation.
 					convertCode = convertCode.PadLeft(5,'0');
 					// Make sure they're the same value
@@ -63,15 +63,15 @@ namespace ZipCheck
 						result = "Non numeric characters in first 5 digits of zip+4 code";
 					// Pull last 4 for evaluation
 					// Pick up after first five and "-"
-					usZipCenter = code.Substring(6,4);
+					usZipEnd = code.Substring(6,4);
 					// Get int value of code
-					System.Int32.TryParse(usZipCenter, System.Globalization.NumberStyles.None, null, out codeLength);
+					System.Int32.TryParse(usZipEnd, System.Globalization.NumberStyles.None, null, out codeValue);
 					// Convert back to string
-					convertCode = codeLength.ToString();
+					convertCode = codeValue.ToString();
 					// Pad with 0s on left, in string to length evaluation.
 					convertCode = convertCode.PadLeft(4,'0');
 					// Make sure they're the same value
-					if (!usZipCenter.Equals(convertCode))
+					if (!usZipEnd.Equals(convertCode))
 						result = "Non numeric characters in last 4 digits of zip+4 code ";
 					// Testing the 6th character for "-"
 					// this is 6th character
