@@ -10,12 +10,12 @@ Public Class JapanCodeCheck
         If code.Length = 8 Then
             'first three
             Dim firstThree As String = code.Substring(0, 3)
-            Dim firstThreeNonI As Int32 = 0
+            Dim firstThreeNumI As Int32 = 0
             ' With NumberStyles.None, signs, spaces and other non-digits make TryParse fail and
             ' leave 0, so padding back to three digits exposes them: "12a" becomes "000" and
             ' mismatches, while "012" becomes 12, then "012", and matches.
-            Int32.TryParse(firstThree, Globalization.NumberStyles.None, Globalization.CultureInfo.InvariantCulture, firstThreeNonI)
-            strCheck = Convert.ToString(firstThreeNonI)
+            Int32.TryParse(firstThree, Globalization.NumberStyles.None, Globalization.CultureInfo.InvariantCulture, firstThreeNumI)
+            strCheck = Convert.ToString(firstThreeNumI)
             strCheck = strCheck.PadLeft(3, "0"c)
             If firstThree <> strCheck Then
                 strCheckCode = "Non numeric characters in first 3 digits"
