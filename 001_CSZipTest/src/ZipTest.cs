@@ -1,12 +1,10 @@
 /*
  * Prints each sample code before its result, so every result line follows the code it belongs to;
- * one ZipCheck instance handles both US codes, and the Canadian checker is called through its
- * PostCodeChecker type.
+ * one ZipCheck instance handles both US codes, and one CanadaCodeChecker both Canadian checks.
  */
 using System;
 using ZipCheck;
 using CanadaCodeCheck;
-using PostCodeCheck;
 
 namespace CSZipTest{
 
@@ -27,13 +25,13 @@ namespace CSZipTest{
 			string caZip = "M5W 1E6";
 			Console.Write("Checking for Canada ");
 			Console.WriteLine(caZip);
-			Console.WriteLine(((PostCodeChecker)cc).Check(caZip));
+			Console.WriteLine(cc.Check(caZip));
 			// A ZIP+4-style code is sent to the Canadian checker, so its output shows how that
 			// checker treats a non-Canadian format.
 			string proZip = "04112-0001";
 			Console.Write("Checking for Canada ");
 			Console.WriteLine(proZip);
-			Console.WriteLine(((PostCodeChecker)cc).Check(proZip));
+			Console.WriteLine(cc.Check(proZip));
 			// Holds the console open until Enter so the results stay visible.
 			Console.ReadLine( );
 		}
