@@ -10,9 +10,7 @@ namespace PostCodeCheck
     {
         public virtual string Check(string code)
         {
-            String result = null;
-            result = "OK";
-            return result;
+            return "OK";
         }
 
 
