@@ -1,5 +1,5 @@
 /*
- * Validates a seven-character code for the framework's Check override, requiring letters at
+ * Validates a seven-character code as its override of PostCodeChecker.Check, requiring letters at
  * positions 0, 2 and 5, digits at 1, 4 and 6, and a space at 3, and returns "OK" or a message.
  */
 using System;
